@@ -703,7 +703,6 @@ Partial Class frmMain
         Me.lbScores.ForeColor = System.Drawing.SystemColors.Highlight
         Me.lbScores.ItemHeight = 18
         Me.lbScores.Location = New System.Drawing.Point(8, 48)
-        Me.lbScores.MultiColumn = True
         Me.lbScores.Name = "lbScores"
         Me.lbScores.Size = New System.Drawing.Size(760, 218)
         Me.lbScores.TabIndex = 0
