@@ -1,16 +1,16 @@
 ''' <summary>
 ''' Answers each MsgBox and InputBox that the program opens, from a Windows Forms timer on the
-''' test's thread: an InputBox gets Answer typed in, then OK is pressed. Seen keeps each dialog's
+''' test's thread: an InputBox gets the answer typed in, then OK is pressed. Seen keeps each dialog's
 ''' caption and message. A new one stops the one before it.
 ''' </summary>
 Friend Class Dialogs
     Private WithEvents tmrAnswer As New Timer With {.Interval = 20}
-    Public Answer As String
+    Private ReadOnly answer As String
     Public ReadOnly Seen As New List(Of String)
     Private Shared current As Dialogs
 
     Public Sub New(Optional ByVal pAnswer As String = "")
-        Answer = pAnswer
+        answer = pAnswer
         If current IsNot Nothing Then current.tmrAnswer.Stop()
         current = Me
         tmrAnswer.Start()
@@ -23,7 +23,7 @@ Friend Class Dialogs
             Dim message = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Seen.Add(f.Text & " " & If(message Is Nothing, "", message.GetValue(f)))
             For Each box In f.Controls.OfType(Of TextBox)()
-                box.Text = Answer
+                box.Text = answer
             Next
             f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
         Next
