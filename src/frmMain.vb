@@ -102,8 +102,8 @@ Public Class frmMain
 
             ' Read the rows of the file.
             Do While Not EOF(1)
-                ' Read one line from the file.
-                Input(1, s)
+                ' Read one whole line from the file, commas and leading spaces included.
+                s = LineInput(1)
                 ' A blank line ends the read.
                 If s.Length = 0 Then Exit Do
                 ' Each line is cut at fixed column offsets 0, 20, 26, 34, 44, 52 and 57, the
@@ -138,7 +138,7 @@ Public Class frmMain
                 ' Empty names are written as "???".
                 If scores(cnt).Name.Length = 0 Then scores(cnt).Name = "???"
                 s = FormatScore(cnt)
-                ' Each record goes on its own line so LoadScores can read it back with Input.
+                ' Each record goes on its own line so LoadScores can read it back with LineInput.
                 Print(1, s)
                 Print(1, vbCrLf)
             Next

@@ -151,7 +151,7 @@ Public Class JobTests
     <Fact>
     Public Sub ClosingSavesTheTableAndTheNextStartReadsItBack()
         Dim folder = Dialogs.NewFolder()
-        Dim answerer As New Dialogs("Bo")
+        Dim answerer As New Dialogs(" Bo, Jr")
         Dim f = Dialogs.OpenMain(folder)
         StartSet(f, 1)
         Answer(f, "3", "4")
@@ -159,7 +159,7 @@ Public Class JobTests
         f.MenuItem3.PerformClick()
 
         Dim saved = File.ReadAllLines(folder & ScoreFile)
-        Assert.StartsWith("Bo ", shown)
+        Assert.StartsWith(" Bo, Jr ", shown)
         Assert.Equal(shown, saved(0))
         answerer.Seen.Clear()
         Dim again = Dialogs.OpenMain(folder)
