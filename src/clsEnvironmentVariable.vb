@@ -11,7 +11,6 @@ Public Class clsEnvironmentVariable
         Dim l As Integer
         Dim result As String
         result = Environ(s)
-        Dim variableTmp As String = ""
 
         ' Environ returns an empty string past the last entry, which ends the scan.
         While result <> ""

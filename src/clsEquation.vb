@@ -159,7 +159,6 @@ Public Class clsEquation
     ''' </summary>
     Public Function Init(Optional ByVal pNumerator As Integer = -1, Optional ByVal pDenominator As Integer = -1) As Integer
 
-        Dim s As Integer = -1
         Dim runawayCounter As Integer = 100000
         Dim isOK As Boolean = True
 
@@ -232,8 +231,7 @@ Public Class clsEquation
 
         End While
 
-        s = runawayCounter
-        Init = s
+        Init = runawayCounter
     End Function
     ''' <summary>
     ''' Returns the largest factor of at least 2 shared by both values, or 0 when there is none;
