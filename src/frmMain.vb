@@ -77,7 +77,7 @@ Public Class frmMain
             equation(i) = New clsEquation
         Next
 
-        txtSeed.Text = (42).ToString
+        txtSeed.Text = "42"
         ' Order matters here. The equations must exist before InitProgram reads their limits.
         ' InitProgram sets padLen, and InitScores creates the score objects, before LoadScores and
         ' DisplayScores use them.
@@ -230,7 +230,7 @@ Public Class frmMain
 
             ' Example: 7 of 9 gives 77.78. The label shows Int, which is 77, while
             ' CheckForHighScore receives CInt, which rounds to 78.
-            Dim total As Double = CInt(TotalCorrect * 100) / CInt(totalProblems)
+            Dim total As Double = TotalCorrect * 100 / totalProblems
             lblYay.Text = "You scored " & Int(total) & "%!" & vbCrLf & "Click Go when you are ready for a new set of problems."
             ShowTimers(True)
             If CheckForHighScore(CInt(total)) Then
@@ -302,7 +302,7 @@ Public Class frmMain
         padLen(4) = 8
         padLen(5) = 5
 
-        txtNumberOfProblems.Text = CStr(10)
+        txtNumberOfProblems.Text = "10"
 
     End Function
 
