@@ -5,8 +5,8 @@ Public Class frmMain
     Private TotalCorrect As Integer
     Private totalProblemsRequested As Integer
     ''' <summary>
-    ''' The scores array is sized from this constant, but the loops over scores use the fixed range
-    ''' 0 To 9, so the two must stay in step.
+    ''' The number of entries in the high score table; the scores array and the loops over it are
+    ''' sized from this constant.
     ''' </summary>
     Private Const maxScores As Int16 = 10
 
@@ -95,7 +95,7 @@ Public Class frmMain
             Dim cnt As Integer = 0
             ' Scores are zeroed before reading, so slots missing from the file rank below any real
             ' score.
-            For cnt = 0 To 9
+            For cnt = 0 To maxScores - 1
                 scores(cnt).Score = 0
             Next cnt
             cnt = 0
@@ -134,7 +134,7 @@ Public Class frmMain
             ' Save the data from the records.
             Dim cnt As Integer = 0
             Dim s As String
-            For cnt = 0 To 9
+            For cnt = 0 To maxScores - 1
                 ' Empty names are written as "???".
                 If scores(cnt).Name.Length = 0 Then scores(cnt).Name = "???"
                 s = FormatScore(cnt)
@@ -146,7 +146,7 @@ Public Class frmMain
             ' Close the file.
             FileClose(1)
         Catch
-            MsgBox("Unable to process scores file (" & basMain.scoreFolderPath & "ReducingFractionsScores.txt): " & Err.Description, MsgBoxStyle.Information, "oops")
+            MsgBox("Unable to process scores file (" & basMain.scoreFolderPath & ScoreFile & "): " & Err.Description, MsgBoxStyle.Information, "oops")
         End Try
 
         ' Close the file.
@@ -155,7 +155,7 @@ Public Class frmMain
 
     Private Function DisplayScores() As Int16
         lbScores.Items.Clear()
-        For cnt As Integer = 0 To 9
+        For cnt As Integer = 0 To maxScores - 1
             Dim s As String = FormatScore(cnt)
             lbScores.Items.Add(s)
         Next
@@ -365,7 +365,7 @@ Public Class frmMain
 
     Private Function InitScores() As Boolean
 
-        For cnt As Integer = 0 To 9
+        For cnt As Integer = 0 To maxScores - 1
             scores(cnt) = New clsScore
             ' Every slot starts with no name, a zero score and a fixed placeholder date.
             scores(cnt).Init("", 0, 0, 0, 0, 0, CType("1/1/81", Date))
@@ -382,7 +382,7 @@ Public Class frmMain
 
         CheckForHighScore = False
 
-        For i As Integer = 0 To 9
+        For i As Integer = 0 To maxScores - 1
             ' Using <= puts a tie above the existing entry. Only the first slot that qualifies is
             ' used.
             If scores(i).Score <= pScore Then
@@ -390,9 +390,9 @@ Public Class frmMain
                 ' If the name is left empty or the box is cancelled, the table is unchanged, but
                 ' the function still returns True.
                 If s <> "" Then
-                    ' Entries shift down one place from slot 8 up to i, so the old slot 9 entry is
-                    ' dropped.
-                    For j As Integer = 8 To i Step -1
+                    ' Entries shift down one place from the second-last slot up to i, so the old
+                    ' last entry is dropped.
+                    For j As Integer = maxScores - 2 To i Step -1
                         scores(j + 1).Score = scores(j).Score
                         scores(j + 1).DateStamp = scores(j).DateStamp
                         scores(j + 1).Name = scores(j).Name
@@ -403,9 +403,9 @@ Public Class frmMain
                     Next j
                     scores(i).Score = pScore
                     scores(i).DateStamp = Now
-                    ' Names are cut to 20 characters to fit the name column, padLen(0).
-                    If s.Length > 20 Then
-                        scores(i).Name = s.Substring(0, 20)
+                    ' Names are cut to fit the name column, padLen(0).
+                    If s.Length > padLen(0) Then
+                        scores(i).Name = s.Substring(0, padLen(0))
                     Else
                         scores(i).Name = s
                     End If
